@@ -1,0 +1,220 @@
+Public Class PF4M_StopBrakeModes_Page
+    Inherits RADrvWizardControls.WizardPage
+
+    Public Sub New()
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+
+    End Sub
+
+    Public Sub New(ByVal parent As RADrvWizardControls.TreeWizardForm)
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+        portNumber = CType(parent, PF4MStartupWizard).m_Port
+
+        dcbraketimeTextBox.PortNumber = portNumber
+        dbresistorSelComboBox.PortNumber = portNumber
+        dcbrakelevelTextBox.PortNumber = portNumber
+        stopmodeComboBox.PortNumber = portNumber
+        dbdutycycleTextBox.PortNumber = portNumber
+
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        ' In design mode there is no drive to query, so only the base load runs.
+        If DesignMode Then
+            MyBase.OnLoad(e)
+            Return
+        End If
+        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dbresistorSelLabel, "[P427 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 427).pi.strName & "]")
+        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(stopmodeLabel, "[P107 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 107).pi.strName & "]")
+        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dcbrakelevelLabel, "[P425 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 425).pi.strName & "]")
+        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dcbraketimeLabel, "[P424 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 424).pi.strName & "]")
+        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dbdutycycleLabel, "[P428 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 428).pi.strName & "]")
+
+        Dirty = False
+
+        ' Set before ModifyMinMax, which switches the override off again when no rating can be
+        ' read.
+        dcbrakelevelTextBox.OverrideParameterBounds = True
+        ModifyMinMax()
+
+        ' Runs last, so the base load sees the bounds and port already set.
+        MyBase.OnLoad(e)
+    End Sub
+
+    Public Overrides Function IsPageLegal() As Boolean
+        'Call modification of MinMax based on motor Amperage in case the motor definition was changed
+        ModifyMinMax()
+        Return MyBase.IsPageLegal
+    End Function
+
+    Public Overrides Sub InitializePageParameters()
+        MyBase.InitializePageParameters()
+
+        'Call setup of stop mode based on stored values of P107, P427 in case the page was previously displayed
+        'and the values were changed.
+        StopModeChoice()
+        ' The handler never reads its arguments, so passing Nothing is allowed.
+        dbresistorSelComboBox_SelectedIndexChanged(Nothing, Nothing)
+
+    End Sub
+
+    Protected Sub SetMinMax(ByRef myTextBox As RADrvWizardControls.ParameterTextBox, ByVal newMax As String, ByVal newMin As String)
+
+        ' A parameter number of zero or less skips both the clamping and the new bounds.
+        If myTextBox.ParameterNumber > 0 Then
+            ' A cached value outside the new range is clamped in the box and in the cache. An
+            ' error explains the change before the bounds are narrowed.
+            If Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
+                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMaxChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
+                myTextBox.Text = newMax
+                CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, CType(newMax, String))
+            ElseIf Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
+                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMinChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
+                myTextBox.Text = newMin
+                CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, CType(newMin, String))
+            End If
+
+            myTextBox.UserEngMaxValue = newMax
+            myTextBox.UserEngMinValue = newMin
+        End If
+
+    End Sub
+
+    Protected Sub ModifyMinMax()
+        Dim Amps As String = ""
+        Dim SetInternalAmps As String = "0"
+
+        'Get the device configuration text after the model number
+        DeviceAccessObj.GetDeviceConfigurationText(portNumber, Amps)
+
+        ' The rating is read only when the text contains an "A" after its first character.
+        ' Otherwise the bounds override is turned off, and the field falls back to the parameter's
+        ' own limits.
+        If Amps.IndexOf("A") > 0 Then
+            If Amps.IndexOf("V") > 0 Then
+                ' Parsing starts at the first "V", so a number before the voltage is never taken
+                ' as the current.
+                SetInternalAmps = Amps.Substring(Amps.IndexOf("V"))
+            Else
+                SetInternalAmps = Amps
+            End If
+
+            ' Drops leading non-digits. If nothing is left, the "A" test below fails and the
+            ' override is turned off.
+            While SetInternalAmps.Length > 0
+                If IsNumeric(SetInternalAmps.Substring(0, 1)) Then
+                    Exit While
+                Else
+                    SetInternalAmps = SetInternalAmps.Substring(1)
+                End If
+            End While
+
+
+            If SetInternalAmps.IndexOf("A") > 0 Then
+                SetInternalAmps = SetInternalAmps.Substring(0, SetInternalAmps.IndexOf("A"))
+                If IsNumeric(SetInternalAmps) Then
+                    ' For example, "240V 10A" becomes "V 10A", then "10A", then "10". The maximum
+                    ' is 10 * 1.5 = 15, and the minimum is 0.
+                    SetMinMax(dcbrakelevelTextBox, (Convert.ToDouble(SetInternalAmps) * 1.5).ToString, 0)
+                Else
+                    dcbrakelevelTextBox.OverrideParameterBounds = False
+                End If
+            Else
+                dcbrakelevelTextBox.OverrideParameterBounds = False
+            End If
+        Else
+            dcbrakelevelTextBox.OverrideParameterBounds = False
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Clears the message left by SetMinMax once the brake level text changes.
+    ''' </summary>
+    Private Sub UnsetInfoDueToTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dcbrakelevelTextBox.TextChanged
+        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(CType(sender, Windows.Forms.Control), "")
+    End Sub
+
+    Protected Function MultInternaltoEng(ByVal Parameter As Integer, ByVal MultFactor As Double) As String
+        Dim newInternal As Integer
+        Dim newEngineer As String = ""
+
+        ' The conversion to Integer rounds halves to even. With nValue 3 and a factor of 1.5, 4.5
+        ' becomes 4.
+        newInternal = CType(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, Parameter).pi.nValue * MultFactor, Integer)
+        DeviceAccessObj.ConvertParameterInternalValueToEngineer(portNumber, Parameter, newInternal, newEngineer)
+        Return newEngineer
+
+    End Function
+
+    Protected Overridable Sub stopmodeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stopmodeComboBox.SelectedIndexChanged
+
+        StopModeChoice()
+
+    End Sub
+
+    Protected Sub StopModeChoice()
+
+        ' With no selection (index -1), the enabled states stay as they were.
+        If stopmodeComboBox.SelectedIndex >= 0 Then
+            ' Only these stop modes enable both the DC brake level and the brake time.
+            If stopmodeComboBox.SelectedEnum = 2 Or _
+               stopmodeComboBox.SelectedEnum = 3 Or _
+               stopmodeComboBox.SelectedEnum = 6 Or _
+               stopmodeComboBox.SelectedEnum = 7 Then
+
+                dcbrakelevelTextBox.Enabled = True
+                dcbrakelevelLabel.Enabled = True
+                dcbrakelevelLabel2.Enabled = True
+
+                dcbraketimeTextBox.Enabled = True
+                dcbraketimeLabel.Enabled = True
+                dcbraketimeLabel2.Enabled = True
+            Else
+                If stopmodeComboBox.SelectedEnum = 2 Then
+                    dcbrakelevelTextBox.Enabled = True
+                    dcbrakelevelLabel.Enabled = True
+                    dcbrakelevelLabel2.Enabled = True
+                Else
+                    dcbrakelevelTextBox.Enabled = False
+                    dcbrakelevelLabel.Enabled = False
+                    dcbrakelevelLabel2.Enabled = False
+                End If
+
+                dcbraketimeTextBox.Enabled = False
+                dcbraketimeLabel.Enabled = False
+                dcbraketimeLabel2.Enabled = False
+            End If
+        End If
+
+    End Sub
+
+    Private Sub dbresistorSelComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dbresistorSelComboBox.SelectedIndexChanged
+
+        ' With no selection, the enabled states stay as they were.
+        If dbresistorSelComboBox.SelectedIndex >= 0 Then
+            ' The duty cycle field is enabled for resistor choice 3 only.
+            If dbresistorSelComboBox.SelectedEnum = 3 Then
+
+                dbdutycycleTextBox.Enabled = True
+                dbdutycycleLabel.Enabled = True
+                dbdutycycleLabel2.Enabled = True
+            Else
+                dbdutycycleTextBox.Enabled = False
+                dbdutycycleLabel.Enabled = False
+                dbdutycycleLabel2.Enabled = False
+
+            End If
+        End If
+
+    End Sub
+
+End Class
