@@ -276,12 +276,12 @@ Public Class PF4M_SpeedControl_Page
 
         'Check to see if the current min/max is out of range of the new max and min
         If Convert.ToDouble(Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
-            Wizard.WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_SpeedControl_Page2.NewMaxChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
             myTextBox.Text = newMax
+            Wizard.WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_SpeedControl_Page2.NewMaxChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
             Wizard.SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMax)
         ElseIf Convert.ToDouble(Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
-            Wizard.WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_SpeedControl_Page2.NewMinChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
             myTextBox.Text = newMin
+            Wizard.WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_SpeedControl_Page2.NewMinChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
             Wizard.SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMin)
         End If
 

@@ -27,6 +27,21 @@ Public Class WizardFixture
         Return Wizard
     End Function
 
+    ''' <summary>Pumps the wizard's messages until the condition holds or five seconds pass.</summary>
+    Public Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        Dim watch As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
+        While Not condition() AndAlso watch.ElapsedMilliseconds < 5000
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return condition()
+    End Function
+
+    ''' <summary>Replaces the drive file's line of a parameter; an empty line removes it.</summary>
+    Public Sub SetDriveLine(ByVal number As Integer, ByVal line As String)
+        IO.File.WriteAllLines(DrivePath, IO.File.ReadAllLines(DrivePath).Select(Function(old) If(old.StartsWith(number & "|"), line, old)).Where(Function(kept) kept <> "").ToArray())
+    End Sub
+
     Public Function Find(Of T As Control)(ByVal name As String) As T
         Return CType(Wizard.CurrentPage.Controls.Find(name, True)(0), T)
     End Function
