@@ -198,16 +198,16 @@ Public Class PF4M_RampRates_Page
             If Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
 
                 ' If the current value is higher than the new max or lower than the new min, then modify the current value to the new max or min.
+                myTextBox.Text = newMax
                 CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, _
                         String.Format(My.Resources.PF4M_RampRates_Page2.NewMaxChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
-                myTextBox.Text = newMax
                 CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMax)
 
             ElseIf Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
 
+                myTextBox.Text = newMin
                 CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, _
                         String.Format(My.Resources.PF4M_RampRates_Page2.NewMinChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
-                myTextBox.Text = newMin
                 CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMin)
 
 
@@ -304,7 +304,7 @@ Public Class PF4M_RampRates_Page
 
             If acceltime1TextBox.IsValid Then
 
-                Dim temp As String = acceltime2TextBox.Text
+                Dim temp As String = acceltime1TextBox.Text
                 Dim num As Double = -1
 
                 Dim result As Boolean = Double.TryParse(temp, num)
@@ -354,7 +354,7 @@ Public Class PF4M_RampRates_Page
 
             If deceltime1TextBox.IsValid Then
 
-                Dim temp As String = deceltime2TextBox.Text
+                Dim temp As String = deceltime1TextBox.Text
                 Dim num As Double = -1
 
                 Dim result As Boolean = Double.TryParse(temp, num)
