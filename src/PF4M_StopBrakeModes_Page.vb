@@ -73,12 +73,12 @@ Public Class PF4M_StopBrakeModes_Page
             ' A cached value outside the new range is clamped in the box and in the cache. An
             ' error explains the change before the bounds are narrowed.
             If Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMaxChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
                 myTextBox.Text = newMax
+                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMaxChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
                 CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, CType(newMax, String))
             ElseIf Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMinChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
                 myTextBox.Text = newMin
+                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMinChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
                 CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, CType(newMin, String))
             End If
 

@@ -30,8 +30,11 @@ Public Class ParameterTextBox
         Return value >= pi.nMinValue / 10 ^ pi.nDecimals AndAlso value <= pi.nMaxValue / 10 ^ pi.nDecimals
     End Function
 
+    ''' <summary>Shows the cached value; a text that shows that value already is left as it is.</summary>
     Public Sub ShowCachedValue()
-        Text = WizardPage.Wizard.GetCachedParameter(PortNumber, ParameterNumber).piEng.strEngValue
+        Dim cachedText As String = WizardPage.Wizard.GetCachedParameter(PortNumber, ParameterNumber).piEng.strEngValue
+        Dim shown As Double
+        If Not Double.TryParse(Text, shown) OrElse shown <> Convert.ToDouble(cachedText) Then Text = cachedText
     End Sub
 
     ''' <summary>A valid text goes into the cache and, once the page has loaded, marks it dirty.</summary>
