@@ -161,11 +161,11 @@ Public Class PF4M_SpeedControl_Page
 
     Protected Delegate Function GetSpeedControlComboBox_SelIndex_Del() As Integer
     ''' <summary>
-    ''' Reads the selection on the UI thread. If the page has no handle yet, it returns 0 instead of
-    ''' invoking.
+    ''' Reads the selection on the UI thread. If the page has no handle, it returns -1 (no selection)
+    ''' instead of invoking.
     ''' </summary>
     Protected Function GetSpeedControlComboBox_SelIndex() As Integer
-        Dim retVal As Integer = 0
+        Dim retVal As Integer = -1
 
         If speedcontrolComboBox.InvokeRequired Then
             'Create a delegate to call this function
