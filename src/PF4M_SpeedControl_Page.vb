@@ -173,7 +173,7 @@ Public Class PF4M_SpeedControl_Page
                 retVal = Me.Invoke(New GetSpeedControlComboBox_SelIndex_Del(AddressOf GetSpeedControlComboBox_SelIndex))
             End If
         Else
-            retVal = CType(Me.speedcontrolComboBox, System.Windows.Forms.ComboBox).SelectedIndex
+            retVal = Me.speedcontrolComboBox.SelectedIndex
         End If
 
         Return retVal
@@ -192,7 +192,7 @@ Public Class PF4M_SpeedControl_Page
                 retVal = Me.Invoke(New GetSpeedControlComboBox_SelItem_Del(AddressOf GetSpeedControlComboBox_SelItem))
             End If
         Else
-            retVal = CType(Me.speedcontrolComboBox, System.Windows.Forms.ComboBox).SelectedItem
+            retVal = Me.speedcontrolComboBox.SelectedItem
         End If
 
         Return retVal
