@@ -38,29 +38,29 @@ Public Class PF4M_RampRates_Page
         End If
 
         'Tool Tip text
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(maxfreqLabel, "[P105 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 105).pi.strName & "]")
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(minfreqLabel, "[P104 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 104).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(maxfreqLabel, "[P105 - " & Wizard.GetCachedParameter(portNumber, 105).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(minfreqLabel, "[P104 - " & Wizard.GetCachedParameter(portNumber, 104).pi.strName & "]")
 
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(acceltime1Label, "[P109 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 109).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(acceltime1Label, "[P109 - " & Wizard.GetCachedParameter(portNumber, 109).pi.strName & "]")
 
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(acceltime2Label, My.Resources.PF4M_RampRates_Page2.ActualAccelTime)
+        Wizard.WizardToolTip.SetToolTip(acceltime2Label, My.Resources.PF4M_RampRates_Page2.ActualAccelTime)
 
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(deceltime1Label, "[P110 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 110).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(deceltime1Label, "[P110 - " & Wizard.GetCachedParameter(portNumber, 110).pi.strName & "]")
 
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(deceltime2Label, My.Resources.PF4M_RampRates_Page2.ActualDecelTime)
+        Wizard.WizardToolTip.SetToolTip(deceltime2Label, My.Resources.PF4M_RampRates_Page2.ActualDecelTime)
 
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(scurveLabel, "[P403 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 403).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(scurveLabel, "[P403 - " & Wizard.GetCachedParameter(portNumber, 403).pi.strName & "]")
 
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(revoperationCheckBox, "[P434 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 434).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(revoperationCheckBox, "[P434 - " & Wizard.GetCachedParameter(portNumber, 434).pi.strName & "]")
 
         ' The legal-values hint is built with the current culture's decimal separator, which is
         ' the same separator the handlers append.
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(acceltime2TextBox, _
+        Wizard.WizardToolTip.SetToolTip(acceltime2TextBox, _
                                         String.Format( _
                                             My.Resources.PF4M_RampRates_Page2.LegalValues, _
                                             System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator))
 
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(deceltime2TextBox, _
+        Wizard.WizardToolTip.SetToolTip(deceltime2TextBox, _
                                         String.Format( _
                                             My.Resources.PF4M_RampRates_Page2.LegalValues, _
                                             System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator))
@@ -69,7 +69,7 @@ Public Class PF4M_RampRates_Page
         Me.Dirty = False
 
         'Refresh the cached value of the parameter that is not bound to a parameter text box.
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).RefreshAndGetCachedParameter(portNumber, 434)
+        Wizard.RefreshAndGetCachedParameter(portNumber, 434)
 
         ' Only the minimum-frequency box overrides its parameter bounds. The override is set
         ' before ModifyMinMax assigns its user limits.
@@ -104,7 +104,7 @@ Public Class PF4M_RampRates_Page
             revoperationCheckBoxIV = 0
         End If
 
-        If Not CType(Wizard, RADrvWizardControls.RADrvAPIForm).IsParameterInternalValueLegal(revoperationCheckBoxIV, 434, Me.portNumber) Then
+        If Not Wizard.IsParameterInternalValueLegal(revoperationCheckBoxIV, 434, Me.portNumber) Then
             legal = False
         End If
 
@@ -114,7 +114,6 @@ Public Class PF4M_RampRates_Page
 
     Public Overrides Function ApplyChanges() As RADrvWizardControls.WriteResult
         Dim result As RADrvWizardControls.WriteResult
-        Dim bSet As Boolean = False
 
         If Not WizardPageLoaded Then
             Return New RADrvWizardControls.WriteResult
@@ -136,7 +135,7 @@ Public Class PF4M_RampRates_Page
         End If
 
         ' The P434 write outcome is added to the result of the base write.
-        result += Wizard.WriteInternalValueToParameter(CType(revoperationCheckBoxIV, Int64), 434, Me.portNumber, False)
+        result += Wizard.WriteInternalValueToParameter(revoperationCheckBoxIV, 434, Me.portNumber, False)
         Return result
 
     End Function
@@ -159,7 +158,7 @@ Public Class PF4M_RampRates_Page
         revoperationCheckBoxEV = ""
         ' The pending-changes list shows P434 by its enumeration text, not by its number.
         DeviceAccessObj.GetEnumText(portNumber, 434, revoperationCheckBoxIV, revoperationCheckBoxEV)
-        tempList.AddRange(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetPendingChangesForParameter(434, revoperationCheckBoxEV, portNumber))
+        tempList.AddRange(Wizard.GetPendingChangesForParameter(434, revoperationCheckBoxEV, portNumber))
 
         Return tempList
 
@@ -170,7 +169,7 @@ Public Class PF4M_RampRates_Page
 
         MyBase.InitializePageParameters()
 
-        revoperationCheckBoxIV = CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 434).InternalValue
+        revoperationCheckBoxIV = Wizard.GetCachedParameter(portNumber, 434).InternalValue
 
         If revoperationCheckBoxIV = 1 Then
             Me.revoperationCheckBox.Checked = False
@@ -195,20 +194,20 @@ Public Class PF4M_RampRates_Page
         If myTextBox.ParameterNumber > 0 Then
 
             'Checking the current value against the new limits
-            If Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
+            If Convert.ToDouble(Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
 
                 ' If the current value is higher than the new max or lower than the new min, then modify the current value to the new max or min.
                 myTextBox.Text = newMax
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, _
-                        String.Format(My.Resources.PF4M_RampRates_Page2.NewMaxChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMax)
+                Wizard.WizardInfoProvider.SetError(myTextBox, _
+                        String.Format(My.Resources.PF4M_RampRates_Page2.NewMaxChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
+                Wizard.SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMax)
 
-            ElseIf Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
+            ElseIf Convert.ToDouble(Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
 
                 myTextBox.Text = newMin
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, _
-                        String.Format(My.Resources.PF4M_RampRates_Page2.NewMinChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMin)
+                Wizard.WizardInfoProvider.SetError(myTextBox, _
+                        String.Format(My.Resources.PF4M_RampRates_Page2.NewMinChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
+                Wizard.SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMin)
 
 
             End If
@@ -225,30 +224,30 @@ Public Class PF4M_RampRates_Page
     Public Overridable Sub ModifyMinMax()
 
         ' The minimum frequency is allowed from 0 up to the cached maximum frequency, P105.
-        Me.SetMinMax(Me.minfreqTextBox, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 105).piEng.strEngValue, "0")
+        Me.SetMinMax(Me.minfreqTextBox, Wizard.GetCachedParameter(portNumber, 105).piEng.strEngValue, "0")
 
     End Sub
 #End Region
     Private Sub UnsetInfoDueToTextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _
             minfreqTextBox.TextChanged
         ' Editing the minimum frequency clears the notice left by SetMinMax.
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(CType(sender, System.Windows.Forms.Control), "")
+        Wizard.WizardInfoProvider.SetError(CType(sender, System.Windows.Forms.Control), "")
     End Sub
 
     Public Overridable Sub scurveTextBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _
             scurveTextBox.TextChanged
         If (scurveTextBox.Text <> String.Empty) And scurveTextBox.IsValid Then
-            Dim numberVerifier As Boolean = True
+            Dim allZeros As Boolean = True
 
             For index As Integer = 0 To (scurveTextBox.Text.Length - 1)
                 ' Only a text made entirely of zeros and decimal separators counts as no S-curve
                 ' and shows the linear ramp picture. Anything else shows the S-ramp picture.
                 If (scurveTextBox.Text.Chars(index) <> "0" And scurveTextBox.Text.Chars(index) <> Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator) Then
-                    numberVerifier = False
+                    allZeros = False
                 End If
             Next
 
-            If numberVerifier Then
+            If allZeros Then
 
                 Me.srampPicture.Visible = False
                 Me.rampPicture.Visible = True
@@ -263,7 +262,7 @@ Public Class PF4M_RampRates_Page
             ' The S-curve goes into the cached P403 before the actual times are recalculated,
             ' because both handlers read P403 from the cache. An empty or invalid entry leaves the
             ' old cached value in use.
-            CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 403).SetValue(scurveTextBox.Text)
+            Wizard.GetCachedParameter(portNumber, 403).SetValue(scurveTextBox.Text)
         End If
 
         Call acceltime1TextBox_TextChanged(sender, e)
@@ -278,9 +277,9 @@ Public Class PF4M_RampRates_Page
         If WizardPageLoaded Then
             Me.Dirty = True
             If revoperationCheckBox.Checked Then
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 434).SetInternalValue(0)
+                Wizard.GetCachedParameter(portNumber, 434).SetInternalValue(0)
             Else
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 434).SetInternalValue(1)
+                Wizard.GetCachedParameter(portNumber, 434).SetInternalValue(1)
             End If
         End If
 
@@ -304,23 +303,20 @@ Public Class PF4M_RampRates_Page
 
             If acceltime1TextBox.IsValid Then
 
-                Dim temp As String = acceltime1TextBox.Text
                 Dim num As Double = -1
 
-                Dim result As Boolean = Double.TryParse(temp, num)
+                If Double.TryParse(acceltime1TextBox.Text, num) Then
 
-                If result Then
+                    Dim roundedtenths As Integer
 
-                    Dim roundedramppercentage As Integer
-
-                    ramppercentage = Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 403).piEng.strEngValue)
+                    ramppercentage = Convert.ToDouble(Wizard.GetCachedParameter(portNumber, 403).piEng.strEngValue)
 
                     ' The actual time is the set time stretched by the S-curve percentage, kept to
                     ' tenths. With 10.0 and an S-curve of 20: 10.0 * 1.2 * 10 = 120, so the box
                     ' shows 12.0. CInt rounds halves to even, so 22.5 tenths becomes 22.
-                    roundedramppercentage = CInt(Convert.ToDouble(acceltime1TextBox.Text) * (1 + (ramppercentage / 100)) * 10)
+                    roundedtenths = CInt(Convert.ToDouble(acceltime1TextBox.Text) * (1 + (ramppercentage / 100)) * 10)
 
-                    acceltime2TextBox.Text = (Convert.ToDouble(roundedramppercentage) / 10).ToString
+                    acceltime2TextBox.Text = (roundedtenths / 10).ToString
 
 
                     ' A whole number prints with no separator, so one is appended to keep a single
@@ -354,20 +350,17 @@ Public Class PF4M_RampRates_Page
 
             If deceltime1TextBox.IsValid Then
 
-                Dim temp As String = deceltime1TextBox.Text
                 Dim num As Double = -1
 
-                Dim result As Boolean = Double.TryParse(temp, num)
+                If Double.TryParse(deceltime1TextBox.Text, num) Then
 
-                If result Then
+                    Dim roundedtenths As Integer
 
-                    Dim roundedramppercentage As Integer
+                    ramppercentage = Convert.ToDouble(Wizard.GetCachedParameter(portNumber, 403).piEng.strEngValue)
 
-                    ramppercentage = Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 403).piEng.strEngValue)
+                    roundedtenths = CInt(Convert.ToDouble(deceltime1TextBox.Text) * (1 + (ramppercentage / 100)) * 10)
 
-                    roundedramppercentage = CInt(Convert.ToDouble(deceltime1TextBox.Text) * (1 + (ramppercentage / 100)) * 10)
-
-                    deceltime2TextBox.Text = (Convert.ToDouble(roundedramppercentage) / 10).ToString
+                    deceltime2TextBox.Text = (roundedtenths / 10).ToString
 
 
                     If deceltime2TextBox.Text.IndexOf(Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator) < 0 Then
@@ -399,16 +392,16 @@ Public Class PF4M_RampRates_Page
             ' largest entry 9999999 gives 99999990 tenths.
             If (IsNumeric(acceltime2TextBox.Text)) And (acceltime2TextBox.Text.Length < 8) Then
 
-                ramppercentage = Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 403).piEng.strEngValue)
+                ramppercentage = Convert.ToDouble(Wizard.GetCachedParameter(portNumber, 403).piEng.strEngValue)
 
 
-                Dim roundedramppercentage As Integer
+                Dim roundedtenths As Integer
 
                 ' This is the inverse of the actual-time formula. With 12.0 and an S-curve of 20:
                 ' 12.0 / 1.2 * 10 = 100, so the box shows 10.0.
-                roundedramppercentage = CInt((Convert.ToDouble(acceltime2TextBox.Text) / (1 + (ramppercentage / 100))) * 10)
+                roundedtenths = CInt((Convert.ToDouble(acceltime2TextBox.Text) / (1 + (ramppercentage / 100))) * 10)
 
-                acceltime1TextBox.Text = (Convert.ToDouble(roundedramppercentage) / 10).ToString
+                acceltime1TextBox.Text = (roundedtenths / 10).ToString
 
                 If acceltime1TextBox.Text.IndexOf(Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator) < 0 Then
                     acceltime1TextBox.Text = acceltime1TextBox.Text & Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "0"
@@ -435,14 +428,14 @@ Public Class PF4M_RampRates_Page
 
             If (IsNumeric(deceltime2TextBox.Text)) And (deceltime2TextBox.Text.Length < 8) Then
 
-                ramppercentage = Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 403).piEng.strEngValue)
+                ramppercentage = Convert.ToDouble(Wizard.GetCachedParameter(portNumber, 403).piEng.strEngValue)
 
 
-                Dim roundedramppercentage As Integer
+                Dim roundedtenths As Integer
 
-                roundedramppercentage = CInt((Convert.ToDouble(deceltime2TextBox.Text) / (1 + (ramppercentage / 100))) * 10)
+                roundedtenths = CInt((Convert.ToDouble(deceltime2TextBox.Text) / (1 + (ramppercentage / 100))) * 10)
 
-                deceltime1TextBox.Text = (Convert.ToDouble(roundedramppercentage) / 10).ToString
+                deceltime1TextBox.Text = (roundedtenths / 10).ToString
 
                 If deceltime1TextBox.Text.IndexOf(Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator) < 0 Then
                     deceltime1TextBox.Text = deceltime1TextBox.Text & Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "0"
@@ -459,7 +452,7 @@ Public Class PF4M_RampRates_Page
 
     End Sub
 
-    Private Sub maxspeedTextBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _
+    Private Sub maxfreqTextBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _
         maxfreqTextBox.TextChanged
         ' The maximum frequency is validated first so that the minimum frequency is then limited
         ' against the new maximum.
