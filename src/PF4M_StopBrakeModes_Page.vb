@@ -32,11 +32,11 @@ Public Class PF4M_StopBrakeModes_Page
             MyBase.OnLoad(e)
             Return
         End If
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dbresistorSelLabel, "[P427 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 427).pi.strName & "]")
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(stopmodeLabel, "[P107 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 107).pi.strName & "]")
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dcbrakelevelLabel, "[P425 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 425).pi.strName & "]")
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dcbraketimeLabel, "[P424 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 424).pi.strName & "]")
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardToolTip.SetToolTip(dbdutycycleLabel, "[P428 - " & CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, 428).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(dbresistorSelLabel, "[P427 - " & Wizard.GetCachedParameter(portNumber, 427).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(stopmodeLabel, "[P107 - " & Wizard.GetCachedParameter(portNumber, 107).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(dcbrakelevelLabel, "[P425 - " & Wizard.GetCachedParameter(portNumber, 425).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(dcbraketimeLabel, "[P424 - " & Wizard.GetCachedParameter(portNumber, 424).pi.strName & "]")
+        Wizard.WizardToolTip.SetToolTip(dbdutycycleLabel, "[P428 - " & Wizard.GetCachedParameter(portNumber, 428).pi.strName & "]")
 
         Dirty = False
 
@@ -72,14 +72,14 @@ Public Class PF4M_StopBrakeModes_Page
         If myTextBox.ParameterNumber > 0 Then
             ' A cached value outside the new range is clamped in the box and in the cache. An
             ' error explains the change before the bounds are narrowed.
-            If Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
+            If Convert.ToDouble(Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) > Convert.ToDouble(newMax) Then
                 myTextBox.Text = newMax
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMaxChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, CType(newMax, String))
-            ElseIf Convert.ToDouble(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
+                Wizard.WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMaxChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMax))
+                Wizard.SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMax)
+            ElseIf Convert.ToDouble(Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue) < Convert.ToDouble(newMin) Then
                 myTextBox.Text = newMin
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMinChange, CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
-                CType(Wizard, RADrvWizardControls.RADrvAPIForm).SetCachedParameter(portNumber, myTextBox.ParameterNumber, CType(newMin, String))
+                Wizard.WizardInfoProvider.SetError(myTextBox, String.Format(My.Resources.PF4M_StopBrakeModes_Page2.NewMinChange, Wizard.GetCachedParameter(portNumber, myTextBox.ParameterNumber).piEng.strEngValue, newMin))
+                Wizard.SetCachedParameter(portNumber, myTextBox.ParameterNumber, newMin)
             End If
 
             myTextBox.UserEngMaxValue = newMax
@@ -89,41 +89,41 @@ Public Class PF4M_StopBrakeModes_Page
     End Sub
 
     Protected Sub ModifyMinMax()
-        Dim Amps As String = ""
-        Dim SetInternalAmps As String = "0"
+        Dim ConfigText As String = ""
+        Dim RatedAmps As String = "0"
 
         'Get the device configuration text after the model number
-        DeviceAccessObj.GetDeviceConfigurationText(portNumber, Amps)
+        DeviceAccessObj.GetDeviceConfigurationText(portNumber, ConfigText)
 
         ' The rating is read only when the text contains an "A" after its first character.
         ' Otherwise the bounds override is turned off, and the field falls back to the parameter's
         ' own limits.
-        If Amps.IndexOf("A") > 0 Then
-            If Amps.IndexOf("V") > 0 Then
+        If ConfigText.IndexOf("A") > 0 Then
+            If ConfigText.IndexOf("V") > 0 Then
                 ' Parsing starts at the first "V", so a number before the voltage is never taken
                 ' as the current.
-                SetInternalAmps = Amps.Substring(Amps.IndexOf("V"))
+                RatedAmps = ConfigText.Substring(ConfigText.IndexOf("V"))
             Else
-                SetInternalAmps = Amps
+                RatedAmps = ConfigText
             End If
 
             ' Drops leading non-digits. If nothing is left, the "A" test below fails and the
             ' override is turned off.
-            While SetInternalAmps.Length > 0
-                If IsNumeric(SetInternalAmps.Substring(0, 1)) Then
+            While RatedAmps.Length > 0
+                If IsNumeric(RatedAmps.Substring(0, 1)) Then
                     Exit While
                 Else
-                    SetInternalAmps = SetInternalAmps.Substring(1)
+                    RatedAmps = RatedAmps.Substring(1)
                 End If
             End While
 
 
-            If SetInternalAmps.IndexOf("A") > 0 Then
-                SetInternalAmps = SetInternalAmps.Substring(0, SetInternalAmps.IndexOf("A"))
-                If IsNumeric(SetInternalAmps) Then
+            If RatedAmps.IndexOf("A") > 0 Then
+                RatedAmps = RatedAmps.Substring(0, RatedAmps.IndexOf("A"))
+                If IsNumeric(RatedAmps) Then
                     ' For example, "240V 10A" becomes "V 10A", then "10A", then "10". The maximum
                     ' is 10 * 1.5 = 15, and the minimum is 0.
-                    SetMinMax(dcbrakelevelTextBox, (Convert.ToDouble(SetInternalAmps) * 1.5).ToString, 0)
+                    SetMinMax(dcbrakelevelTextBox, (Convert.ToDouble(RatedAmps) * 1.5).ToString, 0)
                 Else
                     dcbrakelevelTextBox.OverrideParameterBounds = False
                 End If
@@ -140,7 +140,7 @@ Public Class PF4M_StopBrakeModes_Page
     ''' Clears the message left by SetMinMax once the brake level text changes.
     ''' </summary>
     Private Sub UnsetInfoDueToTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dcbrakelevelTextBox.TextChanged
-        CType(Wizard, RADrvWizardControls.RADrvAPIForm).WizardInfoProvider.SetError(CType(sender, Windows.Forms.Control), "")
+        Wizard.WizardInfoProvider.SetError(CType(sender, Windows.Forms.Control), "")
     End Sub
 
     Protected Function MultInternaltoEng(ByVal Parameter As Integer, ByVal MultFactor As Double) As String
@@ -149,7 +149,7 @@ Public Class PF4M_StopBrakeModes_Page
 
         ' The conversion to Integer rounds halves to even. With nValue 3 and a factor of 1.5, 4.5
         ' becomes 4.
-        newInternal = CType(CType(Wizard, RADrvWizardControls.RADrvAPIForm).GetCachedParameter(portNumber, Parameter).pi.nValue * MultFactor, Integer)
+        newInternal = CType(Wizard.GetCachedParameter(portNumber, Parameter).pi.nValue * MultFactor, Integer)
         DeviceAccessObj.ConvertParameterInternalValueToEngineer(portNumber, Parameter, newInternal, newEngineer)
         Return newEngineer
 
